@@ -55,8 +55,8 @@ Module Module1
     End Function
 
     Public Function OpenData() As Integer 'отваря данни 3
-        If File.Exists("C:\profiles\" & Form1.ListFiles.Text) Then
-            Dim rd As New StreamReader("C:\profiles\" & Form1.ListFiles.Text)
+        If File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFiles.Text)) Then
+            Dim rd As New StreamReader(IO.Path.Combine("C:\profiles", Form1.ListFiles.Text))
             Form1.txtOpenFile.Text = rd.ReadToEnd
             rd.Close()
             Form1.txtOpenFile.Select(0, 0)
@@ -68,8 +68,8 @@ Module Module1
         ' ListFind holds the file names in the same order as the names in ListRes, so both lists
         ' must always be filled and cleared together.
         Form1.ListFind.SelectedIndex = Form1.ListRes.SelectedIndex
-        If File.Exists("C:\profiles\" & Form1.ListFind.Text) Then
-            Dim rd As New StreamReader("C:\profiles\" & Form1.ListFind.Text)
+        If File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFind.Text)) Then
+            Dim rd As New StreamReader(IO.Path.Combine("C:\profiles", Form1.ListFind.Text))
             Form1.txtDataSet.Text = rd.ReadToEnd
             rd.Close()
             Form1.txtDataSet.Select(0, 0)
@@ -137,7 +137,7 @@ Module Module1
         Else : MkDir("C:\profiles")
         End If
 
-        Dim writeData As StreamWriter = New StreamWriter("C:\profiles\" & NameFiles)
+        Dim writeData As StreamWriter = New StreamWriter(IO.Path.Combine("C:\profiles", NameFiles))
         writeData.WriteLine(savedata)
         writeData.Close()
         FilesView()
@@ -191,8 +191,8 @@ Module Module1
         On Error Resume Next
         Select Case MsgBox("Да се изтрие ли " & Form1.Name1.Text & " " & Form1.Name3.Text & " ?", MsgBoxStyle.YesNo)
             Case MsgBoxResult.Yes
-                If File.Exists("C:\profiles\" & Form1.ListFind.Text) Then
-                    My.Computer.FileSystem.DeleteFile("C:\profiles\" & Form1.ListFind.Text)
+                If File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFind.Text)) Then
+                    My.Computer.FileSystem.DeleteFile(IO.Path.Combine("C:\profiles", Form1.ListFind.Text))
                 End If
                 FilesView()
                 ' The result lists are cleared because their indexes no longer match the files
@@ -253,7 +253,7 @@ Module Module1
     Public Function CoppyngF() As Integer
         On Error Resume Next
         Dim nameFile As String = IO.Path.GetFileName(fullPath)
-        NewCopy = "C:\profiles\" & nameFile
+        NewCopy = IO.Path.Combine("C:\profiles", nameFile)
 
 
         If FileToCopy <> "" Then
@@ -305,7 +305,7 @@ Module Module1
 
     Public Function ImageSaveAsNew() As Integer '20
         If ImageNameNew <> "" Then
-            Form1.PictureBox1.Image.Save("C:\profiles\" & ImageNameNew & ".jpg")
+            Form1.PictureBox1.Image.Save(IO.Path.Combine("C:\profiles", ImageNameNew & ".jpg"))
             MsgBox("Файла е записан в папка: 'C:profiles'." & vbNewLine & "За да се визуализира, трябва да бъде посочен !", MsgBoxStyle.Information, "ProFiles")
         End If
         SaveAsNew = 0

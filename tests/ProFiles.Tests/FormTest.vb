@@ -65,14 +65,15 @@ Public MustInherit Class FormTest
         Next
     End Sub
 
-    ''' <summary>Work mode, Файл → Нов, first name, surname, Мъж and photo path, then Запиши / Промени.</summary>
-    Protected Sub AddProfile(first As String, last As String, Optional photo As String = "")
+    ''' <summary>Work mode, Файл → Нов, first name, surname, Мъж, photo path and what more sets, then Запиши / Промени.</summary>
+    Protected Sub AddProfile(first As String, last As String, Optional photo As String = "", Optional more As Action = Nothing)
         F.saveStatus.PerformClick()
         F.AddNewPersonToolStripMenuItem.PerformClick()
         F.Name1.Text = first
         F.Name3.Text = last
         F.SexMan.Checked = True
         F.PicSet.Text = photo
+        If more IsNot Nothing Then more()
         F.SaveData.PerformClick()
     End Sub
 
