@@ -68,6 +68,7 @@ Module Module1
         ' ListFind holds the file names in the same order as the names in ListRes, so both lists
         ' must always be filled and cleared together.
         Form1.ListFind.SelectedIndex = Form1.ListRes.SelectedIndex
+        NameFiles = Form1.ListFind.Text
         If File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFind.Text)) Then
             Dim rd As New StreamReader(IO.Path.Combine("C:\profiles", Form1.ListFind.Text))
             Form1.txtDataSet.Text = rd.ReadToEnd
@@ -110,7 +111,6 @@ Module Module1
     Public Function ZapisData() As Integer '5
 
         If NameopenedF = True Then
-            NameFiles = Form1.ListFind.Text
         Else : NameFiles = NameGenerateFile & Form1.ListFiles.Items.Count & ".dat"
         End If
         ' Each profile file holds 14 lines in this fixed order, which DataRead reads back by
@@ -191,8 +191,8 @@ Module Module1
         On Error Resume Next
         Select Case MsgBox("Да се изтрие ли " & Form1.Name1.Text & " " & Form1.Name3.Text & " ?", MsgBoxStyle.YesNo)
             Case MsgBoxResult.Yes
-                If File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFind.Text)) Then
-                    My.Computer.FileSystem.DeleteFile(IO.Path.Combine("C:\profiles", Form1.ListFind.Text))
+                If File.Exists(IO.Path.Combine("C:\profiles", NameFiles)) Then
+                    My.Computer.FileSystem.DeleteFile(IO.Path.Combine("C:\profiles", NameFiles))
                 End If
                 FilesView()
                 ' The result lists are cleared because their indexes no longer match the files

@@ -35,13 +35,24 @@ Public Class ProfileTests
     <Fact>
     Public Sub SavingAgainRewritesTheProfileInTheForm()
         Start()
+        Dim pic As String = Photo("ivan")
         AddProfile("ivan", "petrov")
-        OpenProfile("IVAN PETROV")
-        F.saveStatus.PerformClick()
-        F.PhoneN.Text = "0888"
+        F.PicSet.Text = pic
         F.SaveData.PerformClick()
         Dim ivan As String = Files().Single()
-        Assert.Equal("0888", File.ReadAllLines(ivan)(8))
+        Assert.Equal(pic, File.ReadAllLines(ivan)(13))
+
+        OpenProfile("IVAN PETROV")
+        F.PhoneN.Text = "0888"
+        F.SaveData.PerformClick()
+        Assert.Equal("0888", File.ReadAllLines(Files().Single())(8))
+
+        Dim saved As String = File.ReadAllText(ivan)
+        AddProfile("maria", "ivanova")
+        F.PhoneN.Text = "0999"
+        F.SaveData.PerformClick()
+        Assert.Equal(saved, File.ReadAllText(ivan))
+        Assert.Equal("0999", File.ReadAllLines(Files().Single(Function(f) f <> ivan))(8))
     End Sub
 
     <Fact>
@@ -102,7 +113,7 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
-    Public Sub DeleteRemovesTheOpenedProfileOnlyOnYes()
+    Public Sub DeleteRemovesTheProfileInTheFormOnlyOnYes()
         Start()
         AddProfile("ivan", "petrov")
         AddProfile("maria", "ivanova")
@@ -121,6 +132,14 @@ Public Class ProfileTests
         Assert.Equal("", F.Name1.Text)
         Assert.Empty(F.ListRes.Items)
         Assert.Empty(F.ListFind.Items)
+
+        OpenProfile("IVAN PETROV")
+        Dim ivan As String = F.ListFind.Text
+        AddProfile("petar", "georgiev")
+        Reply("Yes")
+        F.EraseData.PerformClick()
+        Assert.Contains("PETAR GEORGIEV", Said)
+        Assert.Equal({ivan}, Files())
     End Sub
 
     <Fact>
@@ -128,6 +147,8 @@ Public Class ProfileTests
         Start()
         Dim pic As String = Photo("ivan")
         F.saveStatus.PerformClick()
+        ' Mono's dialog would start in the folder it last showed, which an earlier test deleted.
+        F.OpenFileDialog1.InitialDirectory = Dir
         Answer("DialogForm", Sub(w)
                                  w.Controls.OfType(Of ComboBox).Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = pic
                                  Press(w, "Open")
