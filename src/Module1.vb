@@ -240,7 +240,7 @@ Module Module1
             On Error Resume Next
             Form1.ListFiles.SelectedIndex = Form1.ListFiles.SelectedIndex + 1
             OpenData()
-            If getname <> Form1.txtSearch.Text Then
+            If getname <> "" Then
                 FileToCopy = Form1.txtOpenFile.Lines(13)
                 fullPath = Form1.txtOpenFile.Lines(13)
                 CoppyngF()

@@ -175,6 +175,8 @@ Public Class ProfileTests
         AddProfile("ivan", "petrov", Photo("ivan"))
         AddProfile("maria", "ivanova", Photo("maria"))
         File.WriteAllText(Path.Combine(Profiles, "maria.png"), "kept")
+        F.txtSearch.Text = "ivan"
+        F.FindData.PerformClick()
         F.MovePicToolStripMenuItem.PerformClick()
         Assert.Equal(File.ReadAllBytes(Path.Combine(Dir, "ivan.png")), File.ReadAllBytes(Path.Combine(Profiles, "ivan.png")))
         Assert.Equal("kept", File.ReadAllText(Path.Combine(Profiles, "maria.png")))
