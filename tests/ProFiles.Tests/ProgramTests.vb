@@ -2,6 +2,11 @@
 Public Class ProgramTests
     Inherits FormTest
 
+    ''' <summary>Запиши / Промени, Изтрий, Избери снимка ..., Премахни and Запис изобр.: enabled only in work mode.</summary>
+    Private Function EditButtons() As Control()
+        Return {F.SaveData, F.EraseData, F.AddPic, F.RemovePic, F.Button4}
+    End Function
+
     <Fact>
     Public Sub StartFillsListsInViewModeAndCountsProfiles()
         Directory.CreateDirectory(Profiles)
@@ -18,30 +23,29 @@ Public Class ProgramTests
             Assert.Equal(0, list.Item1.SelectedIndex)
         Next
         Assert.True(F.SearchStatus.Checked)
-        For Each b As Control In {F.SaveData, F.EraseData, F.AddPic, F.RemovePic, F.Button4}
-            Assert.False(b.Enabled, b.Text)
-        Next
+        Assert.All(EditButtons(), Sub(b) Assert.False(b.Enabled, b.Text))
         Assert.Equal("Общо: 2", F.ToolStripStatusLabel1.Text)
     End Sub
 
     <Fact>
     Public Sub WorkModeEnablesAndViewModeDisablesTheEditButtons()
         Start()
-        Dim edit As Control() = {F.SaveData, F.EraseData, F.AddPic, F.RemovePic, F.Button4}
         F.saveStatus.PerformClick()
-        Assert.All(edit, Sub(b) Assert.True(b.Enabled, b.Text))
+        Assert.All(EditButtons(), Sub(b) Assert.True(b.Enabled, b.Text))
         F.SearchStatus.PerformClick()
-        Assert.All(edit, Sub(b) Assert.False(b.Enabled, b.Text))
+        Assert.All(EditButtons(), Sub(b) Assert.False(b.Enabled, b.Text))
     End Sub
 
     <Fact>
     Public Sub NewClearsTheFormOnlyInWorkMode()
         Start()
-        For Each box In {F.Name1, F.Name2, F.Name3, F.Addres, F.PhoneN, F.emaill, F.Vuz, F.PicSet}
+        Dim boxes As TextBox() = {F.Name1, F.Name2, F.Name3, F.Addres, F.PhoneN, F.emaill, F.Vuz, F.PicSet}
+        Dim lists As ComboBox() = {F.dateDay, F.dateMonth, F.dateYear, F.Brother1, F.Sister1}
+        For Each box In boxes
             box.Text = "x"
         Next
         F.SexWomen.Checked = True
-        For Each list In {F.dateDay, F.dateMonth, F.dateYear, F.Brother1, F.Sister1}
+        For Each list In lists
             list.SelectedIndex = 2
         Next
         F.PictureBox1.Image = New Bitmap(4, 4)
@@ -55,11 +59,11 @@ Public Class ProgramTests
 
         F.saveStatus.PerformClick()
         F.AddNewPersonToolStripMenuItem.PerformClick()
-        For Each box In {F.Name1, F.Name2, F.Name3, F.Addres, F.PhoneN, F.emaill, F.Vuz, F.PicSet}
+        For Each box In boxes
             Assert.Equal("", box.Text)
         Next
         Assert.False(F.SexMan.Checked Or F.SexWomen.Checked)
-        For Each list In {F.dateDay, F.dateMonth, F.dateYear, F.Brother1, F.Sister1}
+        For Each list In lists
             Assert.Equal(0, list.SelectedIndex)
         Next
         Assert.Null(F.PictureBox1.Image)
