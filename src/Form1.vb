@@ -95,9 +95,9 @@ Public Class Form1
 
     Private Sub SaveData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveData.Click
 
-        ' Sex is stored as 1 for man and 2 for woman. If neither button is checked, sex keeps the
-        ' value it already had, and 0 blocks the save.
-        If SexMan.Checked = True Then sex = 1
+        ' Sex is stored as 1 for man and 2 for woman. If neither button is checked, sex is 0, which
+        ' blocks the save.
+        If SexMan.Checked = True Then sex = 1 Else sex = 0
         If SexWomen.Checked = True Then sex = 2
 
         ' Empty optional fields get "-" before the name and sex check. A rejected save still

@@ -37,6 +37,7 @@ Module Module1
     Public Function Search() As Integer 'Търси по име '2
 
         Form1.txtOpenFile.Text = ""
+        Form1.ListFiles.SelectedIndex = 0
         For i As Integer = 0 To Form1.ListFiles.Items.Count
             On Error Resume Next
             Form1.ListFiles.SelectedIndex = Form1.ListFiles.SelectedIndex + 1
@@ -140,6 +141,7 @@ Module Module1
         Dim writeData As StreamWriter = New StreamWriter(IO.Path.Combine("C:\profiles", NameFiles))
         writeData.WriteLine(savedata)
         writeData.Close()
+        If Err.Number <> 0 Then MsgBox("Файлът не е записан !", MsgBoxStyle.Critical, "ProFiles")
         FilesView()
     End Function
 
@@ -152,7 +154,7 @@ Module Module1
             On Error Resume Next
             Form1.ListFiles.SelectedIndex = Form1.ListFiles.SelectedIndex + 1
             OpenData()
-            If getname <> Form1.txtSearch.Text Then
+            If getname <> "" Then
                 Form1.ListRes.Items.Add(Form1.txtOpenFile.Lines(0) & " " & Form1.txtOpenFile.Lines(2))
                 Form1.ListFind.Items.Add(Form1.ListFiles.Text)
                 getname = ""
@@ -169,9 +171,10 @@ Module Module1
         ' Label14 marks a profile with no photo path, Label15 a path whose file is not on disk.
         If Form1.PicSet.Text <> "" Then
             If IO.File.Exists(Form1.PicSet.Text) Then
-                Dim fs As New FileStream(Form1.PicSet.Text, FileMode.Open)
-                Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
-                fs.Close()
+                Dim img As System.Drawing.Image
+                Using fs As New FileStream(Form1.PicSet.Text, FileMode.Open), src As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                    img = New Bitmap(src)
+                End Using
                 Form1.PictureBox1.Image = img
                 LoadPic = img
                 Form1.Button2.Enabled = True
@@ -284,10 +287,13 @@ Module Module1
         Form1.PictureBox1.Image = LoadPic
         Dim bmp As New Bitmap(Form1.PictureBox1.Image)
         Dim Gr As Graphics
+        Dim Fnt As New Font("Arial", WaterSize, FontStyle.Regular)
         Gr = Graphics.FromImage(bmp)
         ' WaterPosition1 and WaterPosition2 are the x and y of the text in pixels, and WaterSize
         ' is the font size.
-        Gr.DrawString(Form1.Name1.Text & " " & Form1.Name3.Text, New Font("Arial", WaterSize, FontStyle.Regular), WaterColor, WaterPosition1, WaterPosition2)
+        Gr.DrawString(Form1.Name1.Text & " " & Form1.Name3.Text, Fnt, WaterColor, WaterPosition1, WaterPosition2)
+        Gr.Dispose()
+        Fnt.Dispose()
         Form1.PictureBox1.Image = bmp
 
     End Function

@@ -30,6 +30,13 @@ Public Class ProfileTests
         Assert.Equal({"IVAN", "-", "PETROV", "1", "3", "0", "21", "-", "0888", "-", "-", "2", "0", ""},
                      File.ReadAllLines(Files().Single()).Take(14))
         Assert.Equal("Общо: 1", F.ToolStripStatusLabel1.Text)
+
+        F.AddNewPersonToolStripMenuItem.PerformClick()
+        F.Name1.Text = "maria"
+        Reply("OK")
+        F.SaveData.PerformClick()
+        Assert.Contains("име и/или пол", Said)
+        Assert.Single(Files())
     End Sub
 
     <Fact>
