@@ -274,11 +274,11 @@ Module Module1
         Dim Num3 As Double
         Dim Num4 As Double
         Randomize()
-        Num1 = CStr(Int((Rnd() * 10)))
-        Num2 = CStr(Int((Rnd() * 10)))
-        Num3 = CStr(Int((Rnd() * 10)))
-        Num4 = CStr(Int((Rnd() * 10)))
-        NameGenerateFile = CStr(Num1) & CStr(Num2) & CStr(Num3) & CStr(Num4)
+        Num1 = Int(Rnd() * 10)
+        Num2 = Int(Rnd() * 10)
+        Num3 = Int(Rnd() * 10)
+        Num4 = Int(Rnd() * 10)
+        NameGenerateFile = Num1 & Num2 & Num3 & Num4
     End Function
 
     Public Function PutInPic() As Integer
