@@ -207,7 +207,7 @@ Public Class Form1
         ' stream is opened only to be closed, and PicSet stores the full path.
         myStream = OpenFileDialog1.OpenFile()
 
-        PicSet.Text = OpenFileDialog1.FileName.ToString()
+        PicSet.Text = OpenFileDialog1.FileName
 
         If myStream IsNot Nothing Then
 
